@@ -1,0 +1,259 @@
+''' <summary>
+''' Settings dialog. OK and Cancel both hide it rather than close it, so the same instance and its
+''' control values stay alive between showings.
+''' </summary>
+Public Class SettingsForm
+
+
+    Private osVersion As String = My.Computer.Info.OSVersion.ToString()
+    Private icnCount As Integer = 0
+
+    Private Sub frmSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' StartPosition is Manual, so these lines alone place the dialog: 100 pixels right of and
+        ' below the main window's top-left corner.
+        Me.Left = My.Forms.Form1.Left + 100
+        Me.Top = My.Forms.Form1.Top + 100
+
+        ' Load runs only the first time this instance is shown. Because the dialog is hidden
+        ' rather than closed, later showings do not reload the controls from settings.
+        txtLogName.Text = SettingsAccessor.Settings.usrLogFileName.ToString
+        chkUseDNS.Checked = SettingsAccessor.Settings.usrUseDNS
+        chkUseRefresh.Checked = SettingsAccessor.Settings.usrUseRefresh
+        SndCheckBox.Checked = SettingsAccessor.Settings.usrExclSND
+        RcvCheckBox.Checked = SettingsAccessor.Settings.usrExclRCV
+        chkNOERROR.Checked = SettingsAccessor.Settings.usrExclNOERROR
+        chkNXDOMAIN.Checked = SettingsAccessor.Settings.usrExclNXDOMAIN
+        chkSERVFAIL.Checked = SettingsAccessor.Settings.usrExclSERVFAIL
+        chkREFUSED.Checked = SettingsAccessor.Settings.usrExclREFUSED
+        txtExclHostText.Text = SettingsAccessor.Settings.usrExclHostText.ToString
+        txtInclHostText.Text = SettingsAccessor.Settings.usrInclHostText.ToString
+        chkSaveSplits.Checked = SettingsAccessor.Settings.usrSaveSplits
+
+
+        lblSupport.Text = "http://www.renlanex.com"
+
+        ' The version is built part by part as Major.Minor.Build.Revision, for example 1.4.0.12.
+        ' Each info line ends with vbCrLf so the next append starts on a new line.
+        txtInfo.Text = "App Version: " & My.Application.Info.Version.Major.ToString & "." & _
+        My.Application.Info.Version.Minor.ToString & "." & _
+        My.Application.Info.Version.Build.ToString & "." & _
+        My.Application.Info.Version.Revision.ToString & vbCrLf & _
+        "Windows Version: " & osVersion & vbCrLf & _
+                      "Copyright 2006-2010 ZenbeRia/RenlaNex. All rights reserved." & vbCrLf
+
+        txtInfo.Text = txtInfo.Text & "App Path: " & My.Forms.Form1.AppPath & vbCrLf
+        txtInfo.Text = txtInfo.Text & "Temp Path: " & My.Forms.Form1.TempPath & vbCrLf
+
+    End Sub
+
+    Private Sub AutoDetect()
+        Dim ProcessWindows As Process = New Process
+        Dim FileToMonitor As String = My.Forms.Form1.TempPath & "netsh_output.txt"
+        Dim WinName As String = ""
+        Dim FSO As Object, tf As Object, DataLine As Object
+
+        FSO = CreateObject("Scripting.FileSystemObject")
+
+        Try
+            Select Case Strings.Left(osVersion, 3)
+
+                Case "5.1", "5.2", "6.0"
+                    ProcessWindows.StartInfo.FileName = "cmd.exe"
+
+                    ProcessWindows.StartInfo.Arguments = "/C netsh firewall show logging > """ & FileToMonitor & """ && exit"
+
+                Case "6.1"
+                    ProcessWindows.StartInfo.FileName = "cmd.exe"
+
+                    ProcessWindows.StartInfo.Arguments = "/C netsh firewall show logging > """ & FileToMonitor & """ && exit"
+
+                Case Else
+
+            End Select
+
+            ProcessWindows.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+            ProcessWindows.StartInfo.CreateNoWindow = True
+            ProcessWindows.Start()
+            ProcessWindows.WaitForExit(5000)
+
+
+            If Not ProcessWindows.HasExited Then
+                ProcessWindows.Kill()
+            End If
+
+            ProcessWindows.Close()
+
+
+            tf = FSO.OpenTextFile(FileToMonitor, 1, False)
+
+            Do Until tf.AtEndOfStream = True
+                DataLine = tf.ReadLine()
+                If Strings.Left(DataLine, 13) = "File location" Then
+
+                    WinName = Replace(DataLine, "File location", "")
+                    WinName = Replace(WinName, "=", "")
+                    WinName = Trim(WinName)
+
+                    MessageBox.Show("Detected filename: " & WinName)
+                    txtLogName.Text = WinName
+                    Exit Do
+                End If
+            Loop
+
+            tf.Close()
+        Catch ex As Exception
+            MessageBox.Show("Failed to detect. Please specify a log file manually.", "Settings")
+            txtLogName.Text = ""
+            txtLogName.Focus()
+        End Try
+
+    End Sub
+
+    Private Sub cmdAutoDetect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        AutoDetect()
+    End Sub
+
+    ''' <summary>
+    ''' Nothing is written to settings. Edits stay in the controls because the form is only hidden.
+    ''' </summary>
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Me.Hide()
+    End Sub
+
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+
+        SettingsAccessor.Settings.usrExclRCV = RcvCheckBox.Checked
+        SettingsAccessor.Settings.usrExclSND = SndCheckBox.Checked
+
+        SettingsAccessor.Settings.usrExclNOERROR = chkNOERROR.Checked
+        SettingsAccessor.Settings.usrExclNXDOMAIN = chkNXDOMAIN.Checked
+        SettingsAccessor.Settings.usrExclSERVFAIL = chkSERVFAIL.Checked
+
+        SettingsAccessor.Settings.usrExclREFUSED = chkREFUSED.Checked
+        SettingsAccessor.Settings.usrSaveSplits = chkSaveSplits.Checked
+
+        'These handle the text filtering
+        SettingsAccessor.Settings.usrExclHostText = txtExclHostText.Text
+        SettingsAccessor.Settings.usrInclHostText = txtInclHostText.Text
+
+
+        SettingsAccessor.Settings.usrLogFileName = txtLogName.Text
+
+        ' The Run menu item and the hint label both follow the stored log name. An empty name
+        ' disables Run and asks the user to configure settings. Any other name enables Run and
+        ' shows the path in the F5 prompt.
+        If SettingsAccessor.Settings.usrLogFileName.ToString = "" Then
+            My.Forms.Form1.RunToolStripMenuItem.Enabled = False
+            My.Forms.Form1.lblConfigureSettings.Text = "Configure settings..."
+
+        Else
+            My.Forms.Form1.RunToolStripMenuItem.Enabled = True
+            My.Forms.Form1.lblConfigureSettings.Text = "Press F5 to analyse " & SettingsAccessor.Settings.usrLogFileName.ToString
+
+
+        End If
+
+        SettingsAccessor.Settings.usrUseDNS = chkUseDNS.Checked
+        SettingsAccessor.Settings.usrUseRefresh = chkUseRefresh.Checked
+
+        ' The timer on the main form is switched at once, so the refresh choice takes effect
+        ' without a restart.
+        If chkUseRefresh.Checked = True Then
+            My.Forms.Form1.tmrMin.Enabled = True
+        Else
+            My.Forms.Form1.tmrMin.Enabled = False
+        End If
+
+
+        Me.Hide()
+    End Sub
+
+    Private Sub frmSettings_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+
+    End Sub
+
+
+    Private Sub frmSettings_RightToLeftLayoutChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.RightToLeftLayoutChanged
+
+    End Sub
+
+    Private Sub frmSettings_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+
+        ' Shown fires once the dialog is visible, so the prompt appears over it. The prompt checks
+        ' the stored setting, not the text box.
+        If SettingsAccessor.Settings.usrLogFileName = "" Then
+            MessageBox.Show("Browse to your DNS log, or enter the path manually.")
+        End If
+
+
+    End Sub
+
+    Private Sub lblSupport_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblSupport.LinkClicked
+        System.Diagnostics.Process.Start("http://www.renlanex.com")
+    End Sub
+
+    Private Sub chkNOERROR_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        If chkNXDOMAIN.Checked = True And chkNOERROR.Checked = True And chkSERVFAIL.Checked = True And chkREFUSED.Checked = True Then
+            chkNOERROR.Checked = False
+        End If
+
+
+    End Sub
+
+    Private Sub chkNXDOMAIN_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        If chkNXDOMAIN.Checked = True And chkNOERROR.Checked = True And chkSERVFAIL.Checked = True And chkREFUSED.Checked = True Then
+            chkNXDOMAIN.Checked = False
+        End If
+
+    End Sub
+
+    Private Sub chkSERVFAIL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        If chkNXDOMAIN.Checked = True And chkNOERROR.Checked = True And chkSERVFAIL.Checked = True And chkREFUSED.Checked = True Then
+            chkNXDOMAIN.Checked = False
+        End If
+
+    End Sub
+
+    Private Sub chkREFUSED_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        If chkNXDOMAIN.Checked = True And chkNOERROR.Checked = True And chkSERVFAIL.Checked = True And chkREFUSED.Checked = True Then
+            chkNXDOMAIN.Checked = False
+        End If
+
+    End Sub
+
+    Private Sub cmdBrowse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
+        ' The dialog result is not read here. The chosen path is copied in the FileOk handler
+        ' instead.
+        OpenFileDialog1.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' FileOk is raised only when the user accepts a file, so cancelling Browse leaves the current
+    ''' path unchanged.
+    ''' </summary>
+    Private Sub OpenFileDialog1_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
+        txtLogName.Text = OpenFileDialog1.FileName
+    End Sub
+
+
+    Private Sub SndCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        If SndCheckBox.Checked = True And RcvCheckBox.Checked = True Then
+            RcvCheckBox.Checked = False
+        End If
+
+    End Sub
+
+    Private Sub RcvCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        If RcvCheckBox.Checked = True And SndCheckBox.Checked = True Then
+            SndCheckBox.Checked = False
+        End If
+
+    End Sub
+End Class
