@@ -30,7 +30,7 @@ Public Class MainForm
         Try
             pnlMain.Visible = False
             ' GetQTypes adds the tblQTypes columns, so it can run only once per form instance.
-            frmSettings.DataGridViewQTypes.DataSource = Me.GetQTypes
+            SettingsForm.DataGridViewQTypes.DataSource = Me.GetQTypes
             'add the column names to the data table
             Dim structColumns() As Object = {"Date", "Time", "ThreadID", "Context", "InternalID", "Protocol", "SndRcv", "RemoteIP", "Xid", "QueryResp", "Opcode", "FlagsHex", "FlagsChar", "Response", "QType", "Name"}
             For Each col In structColumns
@@ -653,20 +653,20 @@ Public Class MainForm
         ToolStripStatusLabel1.Text = "Closing ..."
         Me.Refresh()
         'closing this form does not close the settings form, so close it manually
-        frmSettings.Close()
+        SettingsForm.Close()
         Me.Close()
     End Sub
 
     Private Sub ServicesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ServicesToolStripMenuItem.Click
         'Open the second tabbed control form
-        frmSettings.TabControl1.SelectedTab = frmSettings.TabPage1
-        frmSettings.ShowDialog()
+        SettingsForm.TabControl1.SelectedTab = SettingsForm.TabPage1
+        SettingsForm.ShowDialog()
     End Sub
 
     Private Sub Form1_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         ' The settings dialog follows the main form at a 100-pixel offset.
-        frmSettings.Left = Me.Left + 100
-        frmSettings.Top = Me.Top + 100
+        SettingsForm.Left = Me.Left + 100
+        SettingsForm.Top = Me.Top + 100
     End Sub
 
     Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
@@ -741,22 +741,22 @@ Public Class MainForm
             Me.DataGridView0.Columns.Clear()
             ' Columns from the previous binding are removed so that each new source generates its
             ' own columns.
-            Me.DataGridView0.DataSource = vbNull
+            Me.DataGridView0.DataSource = Nothing
 
             Me.DataGridView1.Columns.Clear()
-            Me.DataGridView1.DataSource = vbNull
+            Me.DataGridView1.DataSource = Nothing
 
             Me.DataGridView2.Columns.Clear()
-            Me.DataGridView2.DataSource = vbNull
+            Me.DataGridView2.DataSource = Nothing
 
             Me.DataGridView3.Columns.Clear()
-            Me.DataGridView3.DataSource = vbNull
+            Me.DataGridView3.DataSource = Nothing
 
             Me.DataGridView4.Columns.Clear()
-            Me.DataGridView4.DataSource = vbNull
+            Me.DataGridView4.DataSource = Nothing
 
             Me.DataGridView5.Columns.Clear()
-            Me.DataGridView5.DataSource = vbNull
+            Me.DataGridView5.DataSource = Nothing
 
             ToolStripStatusLabel1.Text = "Compacting " & intMaxProgress & " records..."
             Me.Refresh()
@@ -811,21 +811,21 @@ Public Class MainForm
 
     Private Sub lblConfigureSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblConfigureSettings.Click
         'Open the second tabbed control form
-        frmSettings.TabControl1.SelectedTab = frmSettings.TabPage1
-        frmSettings.ShowDialog()
+        SettingsForm.TabControl1.SelectedTab = SettingsForm.TabPage1
+        SettingsForm.ShowDialog()
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        frmSettings.TabControl1.SelectedTab = frmSettings.TabPage3
-        frmSettings.ShowDialog()
+        SettingsForm.TabControl1.SelectedTab = SettingsForm.TabPage3
+        SettingsForm.ShowDialog()
     End Sub
 
     Private Sub SuggestionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SuggestionsToolStripMenuItem.Click
-        frmSettings.ShowDialog()
+        SettingsForm.ShowDialog()
     End Sub
 
     Private Sub picSuggestions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSuggestions.Click
-        frmSettings.ShowDialog()
+        SettingsForm.ShowDialog()
     End Sub
 
     Private Function UseDns(ByVal ipaddress As String)
@@ -894,8 +894,8 @@ Public Class MainForm
     End Sub
 
     Private Sub ToolStripStatusLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel1.Click
-        frmSettings.TabControl1.SelectedTab = frmSettings.TabPage1 'open setting tab showing current setup
-        frmSettings.ShowDialog()
+        SettingsForm.TabControl1.SelectedTab = SettingsForm.TabPage1 'open setting tab showing current setup
+        SettingsForm.ShowDialog()
     End Sub
 
     Private Sub SplitContainer3_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles SplitContainer3.SplitterMoved

@@ -12,8 +12,8 @@ Public Class SettingsForm
 
         ' StartPosition is Manual, so these lines alone place the dialog: 100 pixels right of and
         ' below the main window's top-left corner.
-        Me.Left = My.Forms.Form1.Left + 100
-        Me.Top = My.Forms.Form1.Top + 100
+        Me.Left = My.Forms.MainForm.Left + 100
+        Me.Top = My.Forms.MainForm.Top + 100
 
         ' Load runs only the first time this instance is shown. Because the dialog is hidden
         ' rather than closed, later showings do not reload the controls from settings.
@@ -42,14 +42,14 @@ Public Class SettingsForm
         "Windows Version: " & osVersion & vbCrLf & _
                       "Copyright 2006-2010 ZenbeRia/RenlaNex. All rights reserved." & vbCrLf
 
-        txtInfo.Text = txtInfo.Text & "App Path: " & My.Forms.Form1.AppPath & vbCrLf
-        txtInfo.Text = txtInfo.Text & "Temp Path: " & My.Forms.Form1.TempPath & vbCrLf
+        txtInfo.Text = txtInfo.Text & "App Path: " & My.Forms.MainForm.LogDirectory & vbCrLf
+        txtInfo.Text = txtInfo.Text & "Temp Path: " & My.Forms.MainForm.TempPath & vbCrLf
 
     End Sub
 
     Private Sub AutoDetect()
         Dim ProcessWindows As Process = New Process
-        Dim FileToMonitor As String = My.Forms.Form1.TempPath & "netsh_output.txt"
+        Dim FileToMonitor As String = My.Forms.MainForm.TempPath & "netsh_output.txt"
         Dim WinName As String = ""
         Dim FSO As Object, tf As Object, DataLine As Object
 
@@ -118,6 +118,8 @@ Public Class SettingsForm
     ''' Nothing is written to settings. Edits stay in the controls because the form is only hidden.
     ''' </summary>
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        ' The dialog result ends the modal loop; Mono's Hide alone leaves the main window disabled.
+        Me.DialogResult = DialogResult.Cancel
         Me.Hide()
     End Sub
 
@@ -144,12 +146,12 @@ Public Class SettingsForm
         ' disables Run and asks the user to configure settings. Any other name enables Run and
         ' shows the path in the F5 prompt.
         If SettingsAccessor.Settings.usrLogFileName.ToString = "" Then
-            My.Forms.Form1.RunToolStripMenuItem.Enabled = False
-            My.Forms.Form1.lblConfigureSettings.Text = "Configure settings..."
+            My.Forms.MainForm.RunToolStripMenuItem.Enabled = False
+            My.Forms.MainForm.lblConfigureSettings.Text = "Configure settings..."
 
         Else
-            My.Forms.Form1.RunToolStripMenuItem.Enabled = True
-            My.Forms.Form1.lblConfigureSettings.Text = "Press F5 to analyse " & SettingsAccessor.Settings.usrLogFileName.ToString
+            My.Forms.MainForm.RunToolStripMenuItem.Enabled = True
+            My.Forms.MainForm.lblConfigureSettings.Text = "Press F5 to analyse " & SettingsAccessor.Settings.usrLogFileName.ToString
 
 
         End If
@@ -160,12 +162,13 @@ Public Class SettingsForm
         ' The timer on the main form is switched at once, so the refresh choice takes effect
         ' without a restart.
         If chkUseRefresh.Checked = True Then
-            My.Forms.Form1.tmrMin.Enabled = True
+            My.Forms.MainForm.tmrMin.Enabled = True
         Else
-            My.Forms.Form1.tmrMin.Enabled = False
+            My.Forms.MainForm.tmrMin.Enabled = False
         End If
 
 
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 
@@ -193,7 +196,7 @@ Public Class SettingsForm
         System.Diagnostics.Process.Start("http://www.renlanex.com")
     End Sub
 
-    Private Sub chkNOERROR_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkNOERROR_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkNOERROR.CheckedChanged
 
         If chkNXDOMAIN.Checked = True And chkNOERROR.Checked = True And chkSERVFAIL.Checked = True And chkREFUSED.Checked = True Then
             chkNOERROR.Checked = False
@@ -202,7 +205,7 @@ Public Class SettingsForm
 
     End Sub
 
-    Private Sub chkNXDOMAIN_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkNXDOMAIN_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkNXDOMAIN.CheckedChanged
 
         If chkNXDOMAIN.Checked = True And chkNOERROR.Checked = True And chkSERVFAIL.Checked = True And chkREFUSED.Checked = True Then
             chkNXDOMAIN.Checked = False
@@ -210,7 +213,7 @@ Public Class SettingsForm
 
     End Sub
 
-    Private Sub chkSERVFAIL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkSERVFAIL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSERVFAIL.CheckedChanged
 
         If chkNXDOMAIN.Checked = True And chkNOERROR.Checked = True And chkSERVFAIL.Checked = True And chkREFUSED.Checked = True Then
             chkNXDOMAIN.Checked = False
@@ -218,7 +221,7 @@ Public Class SettingsForm
 
     End Sub
 
-    Private Sub chkREFUSED_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkREFUSED_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkREFUSED.CheckedChanged
 
         If chkNXDOMAIN.Checked = True And chkNOERROR.Checked = True And chkSERVFAIL.Checked = True And chkREFUSED.Checked = True Then
             chkNXDOMAIN.Checked = False
@@ -241,7 +244,7 @@ Public Class SettingsForm
     End Sub
 
 
-    Private Sub SndCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SndCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SndCheckBox.CheckedChanged
 
         If SndCheckBox.Checked = True And RcvCheckBox.Checked = True Then
             RcvCheckBox.Checked = False
@@ -249,7 +252,7 @@ Public Class SettingsForm
 
     End Sub
 
-    Private Sub RcvCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RcvCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RcvCheckBox.CheckedChanged
 
         If RcvCheckBox.Checked = True And SndCheckBox.Checked = True Then
             SndCheckBox.Checked = False
