@@ -863,6 +863,7 @@ Partial Class MainForm
         '
         'DataGridView5
         '
+        Me.DataGridView5.AllowUserToAddRows = False
         Me.DataGridView5.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView5.Location = New System.Drawing.Point(974, 109)
         Me.DataGridView5.Name = "DataGridView5"
