@@ -420,6 +420,9 @@ Public Class MainForm
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            'the parsed copy is removed after a failed or stopped load too
+            If strTempFileName IsNot Nothing Then System.IO.File.Delete(strTempFileName)
         End Try
     End Function
 
@@ -611,10 +614,9 @@ Public Class MainForm
                 Me.DataGridView0.Columns(15).Width = 0.2 * (Me.DataGridView0.Width - ScrollBarWidth - 6)
             End If
             'sets the various widths of the fields at runtime
-            If Me.DataGridView1.ColumnCount > 2 Then
-                Me.DataGridView1.Columns(0).Width = 0.2 * (Me.DataGridView1.Width - ScrollBarWidth - 6)
-                Me.DataGridView1.Columns(1).Width = 0.2 * (Me.DataGridView1.Width - ScrollBarWidth - 6)
-                Me.DataGridView1.Columns(2).Width = 0.6 * (Me.DataGridView1.Width - ScrollBarWidth - 6)
+            If Me.DataGridView1.ColumnCount > 1 Then
+                Me.DataGridView1.Columns(0).Width = 0.7 * (Me.DataGridView1.Width - ScrollBarWidth - 6)
+                Me.DataGridView1.Columns(1).Width = 0.3 * (Me.DataGridView1.Width - ScrollBarWidth - 6)
             End If
 
             If Me.DataGridView2.ColumnCount > 2 Then
@@ -674,11 +676,13 @@ Public Class MainForm
     End Sub
 
     Private Sub RunAnalysis()
+        Dim tempFile As String = Nothing
+        Dim tempFile2 As String = Nothing
         Try
             lblConfigureSettings.Text = "Analysing. Please wait..."
             pnlMain.Visible = False
-            Dim tempFile As String = IO.Path.GetTempFileName
-            Dim tempFile2 As String = IO.Path.GetTempFileName
+            tempFile = IO.Path.GetTempFileName
+            tempFile2 = IO.Path.GetTempFileName
 
             'reset the exclusion list, the status text and the line count
             strRowFilter = ""
@@ -803,6 +807,9 @@ Public Class MainForm
             Else
                 MessageBox.Show("Error in log file format: " & Err.Number & vbNewLine & ex.Message)
             End If
+            'a failed run removes its temp files too
+            If tempFile IsNot Nothing Then System.IO.File.Delete(tempFile)
+            If tempFile2 IsNot Nothing Then System.IO.File.Delete(tempFile2)
 
         End Try
 
