@@ -8,7 +8,7 @@ Public Class MainForm
     Dim strRowFilter As String = ""
     Dim strLogFile As String = ""
     Public TempPath As String = IO.Path.GetTempPath()
-    Dim strSourceFile As String = SettingsAccessor.Settings.usrLogFileName
+    Dim strSourceFile As String = My.Settings.usrLogFileName
     Dim intMaxProgress As Integer = 0
 
     'set up various data tables that will be used to store the data as it is produced
@@ -57,12 +57,12 @@ Public Class MainForm
             tblSuggestions.Columns.Add("Port", Type.GetType("System.Int32"))
             tblSuggestions.Columns.Add("Notes", Type.GetType("System.String"))
 
-            If SettingsAccessor.Settings.usrLogFileName.ToString = "" Then
+            If My.Settings.usrLogFileName.ToString = "" Then
                 RunToolStripMenuItem.Enabled = False
                 lblConfigureSettings.Text = "Configure settings..."
             Else
                 RunToolStripMenuItem.Enabled = True
-                lblConfigureSettings.Text = "Press F5 to analyse " & SettingsAccessor.Settings.usrLogFileName.ToString
+                lblConfigureSettings.Text = "Press F5 to analyse " & My.Settings.usrLogFileName.ToString
             End If
 
             ' Each tick of this timer repeats the whole analysis.
@@ -70,18 +70,18 @@ Public Class MainForm
 
             ' A usrSplit1 of 0 means no layout has been saved. Only containers 1 to 7 are
             ' restored.
-            If SettingsAccessor.Settings.usrSplit1 > 0 And SettingsAccessor.Settings.usrSaveSplits = True Then
+            If My.Settings.usrSplit1 > 0 And My.Settings.usrSaveSplits = True Then
 
-                Me.Height = SettingsAccessor.Settings.usrHeight
-                Me.Width = SettingsAccessor.Settings.usrWidth
+                Me.Height = My.Settings.usrHeight
+                Me.Width = My.Settings.usrWidth
 
-                Me.SplitContainer1.SplitterDistance = SettingsAccessor.Settings.usrSplit1
-                Me.SplitContainer2.SplitterDistance = SettingsAccessor.Settings.usrSplit2
-                Me.SplitContainer3.SplitterDistance = SettingsAccessor.Settings.usrSplit3
-                Me.SplitContainer4.SplitterDistance = SettingsAccessor.Settings.usrSplit4
-                Me.SplitContainer5.SplitterDistance = SettingsAccessor.Settings.usrSplit5
-                Me.SplitContainer6.SplitterDistance = SettingsAccessor.Settings.usrSplit6
-                Me.SplitContainer7.SplitterDistance = SettingsAccessor.Settings.usrSplit7
+                Me.SplitContainer1.SplitterDistance = My.Settings.usrSplit1
+                Me.SplitContainer2.SplitterDistance = My.Settings.usrSplit2
+                Me.SplitContainer3.SplitterDistance = My.Settings.usrSplit3
+                Me.SplitContainer4.SplitterDistance = My.Settings.usrSplit4
+                Me.SplitContainer5.SplitterDistance = My.Settings.usrSplit5
+                Me.SplitContainer6.SplitterDistance = My.Settings.usrSplit6
+                Me.SplitContainer7.SplitterDistance = My.Settings.usrSplit7
             Else
                 Me.Height = 750
                 Me.Width = 1000
@@ -349,45 +349,45 @@ Public Class MainForm
             ExcludedHostText = ""
             IncludedHostText = ""
 
-            If SettingsAccessor.Settings.usrExclSND Then
+            If My.Settings.usrExclSND Then
                 ' strRowFilter only builds the "Excluding:" status text. RunAnalysis clears it
                 ' before each run so the list does not grow.
                 strRowFilter = strRowFilter & " SND,"
                 ExcludedSndRcv.Add("Snd")
             End If
 
-            If SettingsAccessor.Settings.usrExclRCV Then
+            If My.Settings.usrExclRCV Then
                 strRowFilter = strRowFilter & " RCV,"
                 ExcludedSndRcv.Add("Rcv")
             End If
 
-            If SettingsAccessor.Settings.usrExclNOERROR Then
+            If My.Settings.usrExclNOERROR Then
                 strRowFilter = strRowFilter & " NOERROR,"
                 ExcludedResponses.Add("NOERROR")
             End If
 
-            If SettingsAccessor.Settings.usrExclNXDOMAIN Then
+            If My.Settings.usrExclNXDOMAIN Then
                 strRowFilter = strRowFilter & " NXDOMAIN,"
                 ExcludedResponses.Add("NXDOMAIN")
             End If
 
-            If SettingsAccessor.Settings.usrExclSERVFAIL Then
+            If My.Settings.usrExclSERVFAIL Then
                 strRowFilter = strRowFilter & " SERVFAIL,"
                 ExcludedResponses.Add("SERVFAIL")
             End If
 
-            If SettingsAccessor.Settings.usrExclREFUSED Then
+            If My.Settings.usrExclREFUSED Then
                 strRowFilter = strRowFilter & " REFUSED,"
                 ExcludedResponses.Add("REFUSED")
             End If
 
-            If SettingsAccessor.Settings.usrExclHostText.Length > 0 Then
+            If My.Settings.usrExclHostText.Length > 0 Then
                 strRowFilter = strRowFilter & " Custom Text,"
-                ExcludedHostText = SettingsAccessor.Settings.usrExclHostText
+                ExcludedHostText = My.Settings.usrExclHostText
             End If
 
-            If SettingsAccessor.Settings.usrInclHostText.Length > 0 Then
-                IncludedHostText = SettingsAccessor.Settings.usrInclHostText
+            If My.Settings.usrInclHostText.Length > 0 Then
+                IncludedHostText = My.Settings.usrInclHostText
             End If
 
             ' If the filters leave no rows, CopyToDataTable throws before the assignment. The
@@ -461,7 +461,7 @@ Public Class MainForm
         ' When usrUseDNS is set, each of the up-to-ten addresses is resolved in turn before the
         ' grid is filled.
         For Each row In tblNames
-            If SettingsAccessor.Settings.usrUseDNS Then
+            If My.Settings.usrUseDNS Then
                 strHost = Me.UseDns(row.SrcIP)
                 tblLookups2.Rows.Add(row.SrcIP, strHost, row.packetcount)
             Else
@@ -690,7 +690,7 @@ Public Class MainForm
             intMaxProgress = 0
 
             'update status with the source of the logs
-            strSourceFile = SettingsAccessor.Settings.usrLogFileName
+            strSourceFile = My.Settings.usrLogFileName
 
             ToolStripStatusLabel1.Text = "Opening DNS log " & strSourceFile & "..."
             Me.Refresh()
@@ -957,16 +957,16 @@ Public Class MainForm
 
     Private Sub SaveSettings()
         'Save most of the settings 
-        SettingsAccessor.Settings.usrSplit1 = SplitContainer1.SplitterDistance
-        SettingsAccessor.Settings.usrSplit2 = SplitContainer2.SplitterDistance
-        SettingsAccessor.Settings.usrSplit3 = SplitContainer3.SplitterDistance
-        SettingsAccessor.Settings.usrSplit4 = SplitContainer4.SplitterDistance
-        SettingsAccessor.Settings.usrSplit5 = SplitContainer5.SplitterDistance
-        SettingsAccessor.Settings.usrSplit6 = SplitContainer6.SplitterDistance
-        SettingsAccessor.Settings.usrSplit7 = SplitContainer7.SplitterDistance
+        My.Settings.usrSplit1 = SplitContainer1.SplitterDistance
+        My.Settings.usrSplit2 = SplitContainer2.SplitterDistance
+        My.Settings.usrSplit3 = SplitContainer3.SplitterDistance
+        My.Settings.usrSplit4 = SplitContainer4.SplitterDistance
+        My.Settings.usrSplit5 = SplitContainer5.SplitterDistance
+        My.Settings.usrSplit6 = SplitContainer6.SplitterDistance
+        My.Settings.usrSplit7 = SplitContainer7.SplitterDistance
 
-        SettingsAccessor.Settings.usrHeight = Me.Height
-        SettingsAccessor.Settings.usrWidth = Me.Width
+        My.Settings.usrHeight = Me.Height
+        My.Settings.usrWidth = Me.Width
     End Sub
 
 End Class

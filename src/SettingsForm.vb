@@ -17,18 +17,18 @@ Public Class SettingsForm
 
         ' Load runs only the first time this instance is shown. Because the dialog is hidden
         ' rather than closed, later showings do not reload the controls from settings.
-        txtLogName.Text = SettingsAccessor.Settings.usrLogFileName.ToString
-        chkUseDNS.Checked = SettingsAccessor.Settings.usrUseDNS
-        chkUseRefresh.Checked = SettingsAccessor.Settings.usrUseRefresh
-        SndCheckBox.Checked = SettingsAccessor.Settings.usrExclSND
-        RcvCheckBox.Checked = SettingsAccessor.Settings.usrExclRCV
-        chkNOERROR.Checked = SettingsAccessor.Settings.usrExclNOERROR
-        chkNXDOMAIN.Checked = SettingsAccessor.Settings.usrExclNXDOMAIN
-        chkSERVFAIL.Checked = SettingsAccessor.Settings.usrExclSERVFAIL
-        chkREFUSED.Checked = SettingsAccessor.Settings.usrExclREFUSED
-        txtExclHostText.Text = SettingsAccessor.Settings.usrExclHostText.ToString
-        txtInclHostText.Text = SettingsAccessor.Settings.usrInclHostText.ToString
-        chkSaveSplits.Checked = SettingsAccessor.Settings.usrSaveSplits
+        txtLogName.Text = My.Settings.usrLogFileName.ToString
+        chkUseDNS.Checked = My.Settings.usrUseDNS
+        chkUseRefresh.Checked = My.Settings.usrUseRefresh
+        SndCheckBox.Checked = My.Settings.usrExclSND
+        RcvCheckBox.Checked = My.Settings.usrExclRCV
+        chkNOERROR.Checked = My.Settings.usrExclNOERROR
+        chkNXDOMAIN.Checked = My.Settings.usrExclNXDOMAIN
+        chkSERVFAIL.Checked = My.Settings.usrExclSERVFAIL
+        chkREFUSED.Checked = My.Settings.usrExclREFUSED
+        txtExclHostText.Text = My.Settings.usrExclHostText.ToString
+        txtInclHostText.Text = My.Settings.usrInclHostText.ToString
+        chkSaveSplits.Checked = My.Settings.usrSaveSplits
 
 
         lblSupport.Text = "http://www.renlanex.com"
@@ -125,39 +125,39 @@ Public Class SettingsForm
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
-        SettingsAccessor.Settings.usrExclRCV = RcvCheckBox.Checked
-        SettingsAccessor.Settings.usrExclSND = SndCheckBox.Checked
+        My.Settings.usrExclRCV = RcvCheckBox.Checked
+        My.Settings.usrExclSND = SndCheckBox.Checked
 
-        SettingsAccessor.Settings.usrExclNOERROR = chkNOERROR.Checked
-        SettingsAccessor.Settings.usrExclNXDOMAIN = chkNXDOMAIN.Checked
-        SettingsAccessor.Settings.usrExclSERVFAIL = chkSERVFAIL.Checked
+        My.Settings.usrExclNOERROR = chkNOERROR.Checked
+        My.Settings.usrExclNXDOMAIN = chkNXDOMAIN.Checked
+        My.Settings.usrExclSERVFAIL = chkSERVFAIL.Checked
 
-        SettingsAccessor.Settings.usrExclREFUSED = chkREFUSED.Checked
-        SettingsAccessor.Settings.usrSaveSplits = chkSaveSplits.Checked
+        My.Settings.usrExclREFUSED = chkREFUSED.Checked
+        My.Settings.usrSaveSplits = chkSaveSplits.Checked
 
         'These handle the text filtering
-        SettingsAccessor.Settings.usrExclHostText = txtExclHostText.Text
-        SettingsAccessor.Settings.usrInclHostText = txtInclHostText.Text
+        My.Settings.usrExclHostText = txtExclHostText.Text
+        My.Settings.usrInclHostText = txtInclHostText.Text
 
 
-        SettingsAccessor.Settings.usrLogFileName = txtLogName.Text
+        My.Settings.usrLogFileName = txtLogName.Text
 
         ' The Run menu item and the hint label both follow the stored log name. An empty name
         ' disables Run and asks the user to configure settings. Any other name enables Run and
         ' shows the path in the F5 prompt.
-        If SettingsAccessor.Settings.usrLogFileName.ToString = "" Then
+        If My.Settings.usrLogFileName.ToString = "" Then
             My.Forms.MainForm.RunToolStripMenuItem.Enabled = False
             My.Forms.MainForm.lblConfigureSettings.Text = "Configure settings..."
 
         Else
             My.Forms.MainForm.RunToolStripMenuItem.Enabled = True
-            My.Forms.MainForm.lblConfigureSettings.Text = "Press F5 to analyse " & SettingsAccessor.Settings.usrLogFileName.ToString
+            My.Forms.MainForm.lblConfigureSettings.Text = "Press F5 to analyse " & My.Settings.usrLogFileName.ToString
 
 
         End If
 
-        SettingsAccessor.Settings.usrUseDNS = chkUseDNS.Checked
-        SettingsAccessor.Settings.usrUseRefresh = chkUseRefresh.Checked
+        My.Settings.usrUseDNS = chkUseDNS.Checked
+        My.Settings.usrUseRefresh = chkUseRefresh.Checked
 
         ' The timer on the main form is switched at once, so the refresh choice takes effect
         ' without a restart.
@@ -185,7 +185,7 @@ Public Class SettingsForm
 
         ' Shown fires once the dialog is visible, so the prompt appears over it. The prompt checks
         ' the stored setting, not the text box.
-        If SettingsAccessor.Settings.usrLogFileName = "" Then
+        If My.Settings.usrLogFileName = "" Then
             MessageBox.Show("Browse to your DNS log, or enter the path manually.")
         End If
 
