@@ -160,7 +160,7 @@ Partial Class MainForm
         '
         Me.picSuggestions.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.picSuggestions.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.picSuggestions.Image = Global.App.Resources2.suggestions_16
+        Me.picSuggestions.Image = Global.App.My.Resources.Resources.suggestions_16
         Me.picSuggestions.Location = New System.Drawing.Point(1080, 61)
         Me.picSuggestions.Name = "picSuggestions"
         Me.picSuggestions.Size = New System.Drawing.Size(18, 18)
@@ -214,7 +214,7 @@ Partial Class MainForm
         '
         'RunToolStripMenuItem
         '
-        Me.RunToolStripMenuItem.Image = Global.App.Resources2.go_16
+        Me.RunToolStripMenuItem.Image = Global.App.My.Resources.Resources.go_16
         Me.RunToolStripMenuItem.Name = "RunToolStripMenuItem"
         Me.RunToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F5
         Me.RunToolStripMenuItem.Size = New System.Drawing.Size(114, 22)
@@ -222,7 +222,7 @@ Partial Class MainForm
         '
         'ExitToolStripMenuItem
         '
-        Me.ExitToolStripMenuItem.Image = Global.App.Resources2.remove_icon_16
+        Me.ExitToolStripMenuItem.Image = Global.App.My.Resources.Resources.remove_icon_16
         Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(114, 22)
         Me.ExitToolStripMenuItem.Text = "Exit"
@@ -236,7 +236,7 @@ Partial Class MainForm
         '
         'ServicesToolStripMenuItem
         '
-        Me.ServicesToolStripMenuItem.Image = Global.App.Resources2.settings_16
+        Me.ServicesToolStripMenuItem.Image = Global.App.My.Resources.Resources.settings_16
         Me.ServicesToolStripMenuItem.Name = "ServicesToolStripMenuItem"
         Me.ServicesToolStripMenuItem.Size = New System.Drawing.Size(138, 22)
         Me.ServicesToolStripMenuItem.Text = "Settings"
@@ -244,7 +244,7 @@ Partial Class MainForm
         'SuggestionsToolStripMenuItem
         '
         Me.SuggestionsToolStripMenuItem.Enabled = False
-        Me.SuggestionsToolStripMenuItem.Image = Global.App.Resources2.suggestions_16
+        Me.SuggestionsToolStripMenuItem.Image = Global.App.My.Resources.Resources.suggestions_16
         Me.SuggestionsToolStripMenuItem.Name = "SuggestionsToolStripMenuItem"
         Me.SuggestionsToolStripMenuItem.Size = New System.Drawing.Size(138, 22)
         Me.SuggestionsToolStripMenuItem.Text = "Suggestions"
@@ -258,7 +258,7 @@ Partial Class MainForm
         '
         'AboutToolStripMenuItem
         '
-        Me.AboutToolStripMenuItem.Image = Global.App.Resources2.about_16
+        Me.AboutToolStripMenuItem.Image = Global.App.My.Resources.Resources.about_16
         Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
         Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(107, 22)
         Me.AboutToolStripMenuItem.Text = "About"

@@ -436,7 +436,7 @@ Partial Class SettingsForm
         '
         'PictureBox1
         '
-        Me.PictureBox1.Image = Global.App.Resources2.z_diddy_64
+        Me.PictureBox1.Image = Global.App.My.Resources.Resources.z_diddy_64
         Me.PictureBox1.Location = New System.Drawing.Point(21, 20)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(64, 64)
