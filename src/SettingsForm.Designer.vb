@@ -39,8 +39,8 @@ Partial Class SettingsForm
         Me.chkNXDOMAIN = New System.Windows.Forms.CheckBox
         Me.chkNOERROR = New System.Windows.Forms.CheckBox
         Me.Label6 = New System.Windows.Forms.Label
-        Me.RcvCheckBox = New System.Windows.Forms.CheckBox
-        Me.SndCheckBox = New System.Windows.Forms.CheckBox
+        Me.chkRCV = New System.Windows.Forms.CheckBox
+        Me.chkSND = New System.Windows.Forms.CheckBox
         Me.Label5 = New System.Windows.Forms.Label
         Me.cmdBrowse = New System.Windows.Forms.Button
         Me.chkSaveSplits = New System.Windows.Forms.CheckBox
@@ -160,8 +160,8 @@ Partial Class SettingsForm
         Me.fmeExcludes.Controls.Add(Me.chkNXDOMAIN)
         Me.fmeExcludes.Controls.Add(Me.chkNOERROR)
         Me.fmeExcludes.Controls.Add(Me.Label6)
-        Me.fmeExcludes.Controls.Add(Me.RcvCheckBox)
-        Me.fmeExcludes.Controls.Add(Me.SndCheckBox)
+        Me.fmeExcludes.Controls.Add(Me.chkRCV)
+        Me.fmeExcludes.Controls.Add(Me.chkSND)
         Me.fmeExcludes.Controls.Add(Me.Label5)
         Me.fmeExcludes.Location = New System.Drawing.Point(10, 157)
         Me.fmeExcludes.Name = "fmeExcludes"
@@ -244,25 +244,25 @@ Partial Class SettingsForm
         Me.Label6.TabIndex = 50
         Me.Label6.Text = "Exclude Response"
         '
-        'RcvCheckBox
+        'chkRCV
         '
-        Me.RcvCheckBox.AutoSize = True
-        Me.RcvCheckBox.Location = New System.Drawing.Point(223, 25)
-        Me.RcvCheckBox.Name = "chkRCV"
-        Me.RcvCheckBox.Size = New System.Drawing.Size(48, 17)
-        Me.RcvCheckBox.TabIndex = 49
-        Me.RcvCheckBox.Text = "RCV"
-        Me.RcvCheckBox.UseVisualStyleBackColor = True
+        Me.chkRCV.AutoSize = True
+        Me.chkRCV.Location = New System.Drawing.Point(223, 25)
+        Me.chkRCV.Name = "chkRCV"
+        Me.chkRCV.Size = New System.Drawing.Size(48, 17)
+        Me.chkRCV.TabIndex = 49
+        Me.chkRCV.Text = "RCV"
+        Me.chkRCV.UseVisualStyleBackColor = True
         '
-        'SndCheckBox
+        'chkSND
         '
-        Me.SndCheckBox.AutoSize = True
-        Me.SndCheckBox.Location = New System.Drawing.Point(136, 25)
-        Me.SndCheckBox.Name = "chkSND"
-        Me.SndCheckBox.Size = New System.Drawing.Size(49, 17)
-        Me.SndCheckBox.TabIndex = 48
-        Me.SndCheckBox.Text = "SND"
-        Me.SndCheckBox.UseVisualStyleBackColor = True
+        Me.chkSND.AutoSize = True
+        Me.chkSND.Location = New System.Drawing.Point(136, 25)
+        Me.chkSND.Name = "chkSND"
+        Me.chkSND.Size = New System.Drawing.Size(49, 17)
+        Me.chkSND.TabIndex = 48
+        Me.chkSND.Text = "SND"
+        Me.chkSND.UseVisualStyleBackColor = True
         '
         'Label5
         '
@@ -519,8 +519,8 @@ Partial Class SettingsForm
     Friend WithEvents chkNXDOMAIN As System.Windows.Forms.CheckBox
     Friend WithEvents chkNOERROR As System.Windows.Forms.CheckBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents RcvCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents SndCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRCV As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSND As System.Windows.Forms.CheckBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents txtInclHostText As System.Windows.Forms.TextBox

@@ -20,8 +20,8 @@ Public Class SettingsForm
         txtLogName.Text = My.Settings.usrLogFileName.ToString
         chkUseDNS.Checked = My.Settings.usrUseDNS
         chkUseRefresh.Checked = My.Settings.usrUseRefresh
-        SndCheckBox.Checked = My.Settings.usrExclSND
-        RcvCheckBox.Checked = My.Settings.usrExclRCV
+        chkSND.Checked = My.Settings.usrExclSND
+        chkRCV.Checked = My.Settings.usrExclRCV
         chkNOERROR.Checked = My.Settings.usrExclNOERROR
         chkNXDOMAIN.Checked = My.Settings.usrExclNXDOMAIN
         chkSERVFAIL.Checked = My.Settings.usrExclSERVFAIL
@@ -125,8 +125,8 @@ Public Class SettingsForm
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
-        My.Settings.usrExclRCV = RcvCheckBox.Checked
-        My.Settings.usrExclSND = SndCheckBox.Checked
+        My.Settings.usrExclRCV = chkRCV.Checked
+        My.Settings.usrExclSND = chkSND.Checked
 
         My.Settings.usrExclNOERROR = chkNOERROR.Checked
         My.Settings.usrExclNXDOMAIN = chkNXDOMAIN.Checked
@@ -244,18 +244,18 @@ Public Class SettingsForm
     End Sub
 
 
-    Private Sub SndCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SndCheckBox.CheckedChanged
+    Private Sub chkSND_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSND.CheckedChanged
 
-        If SndCheckBox.Checked = True And RcvCheckBox.Checked = True Then
-            RcvCheckBox.Checked = False
+        If chkSND.Checked = True And chkRCV.Checked = True Then
+            chkRCV.Checked = False
         End If
 
     End Sub
 
-    Private Sub RcvCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RcvCheckBox.CheckedChanged
+    Private Sub chkRCV_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkRCV.CheckedChanged
 
-        If RcvCheckBox.Checked = True And SndCheckBox.Checked = True Then
-            SndCheckBox.Checked = False
+        If chkRCV.Checked = True And chkSND.Checked = True Then
+            chkSND.Checked = False
         End If
 
     End Sub

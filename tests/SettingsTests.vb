@@ -9,7 +9,7 @@ Public Class SettingsTests
                                                                                      Dialog.txtLogName.Text = "/var/log/dns.log"
                                                                                      Dialog.chkUseDNS.Checked = True
                                                                                      Dialog.chkUseRefresh.Checked = True
-                                                                                     Dialog.SndCheckBox.Checked = True
+                                                                                     Dialog.chkSND.Checked = True
                                                                                      Dialog.chkSERVFAIL.Checked = True
                                                                                      Dialog.txtExclHostText.Text = "ads"
                                                                                      Dialog.txtInclHostText.Text = "corp"
@@ -48,11 +48,11 @@ Public Class SettingsTests
     <Fact>
     Public Sub CheckboxRulesKeepSomeRowsIn()
         Dim d = Dialog
-        d.SndCheckBox.Checked = True
-        d.RcvCheckBox.Checked = True
-        Assert.Equal({False, True}, {d.SndCheckBox.Checked, d.RcvCheckBox.Checked})
-        d.SndCheckBox.Checked = True
-        Assert.Equal({True, False}, {d.SndCheckBox.Checked, d.RcvCheckBox.Checked})
+        d.chkSND.Checked = True
+        d.chkRCV.Checked = True
+        Assert.Equal({False, True}, {d.chkSND.Checked, d.chkRCV.Checked})
+        d.chkSND.Checked = True
+        Assert.Equal({True, False}, {d.chkSND.Checked, d.chkRCV.Checked})
 
         ' Checking the fourth response unchecks NOERROR or NXDOMAIN, as each box's rule says.
         Dim responses As CheckBox() = {d.chkNOERROR, d.chkNXDOMAIN, d.chkSERVFAIL, d.chkREFUSED}
