@@ -112,20 +112,20 @@ Public Class MainForm
             ' db-qtypes.txt must sit in the application folder, and LogDirectory already ends with
             ' a backslash. If the file cannot be opened, the error is shown and Nothing is
             ' returned.
-            Using testData As New FileIO.TextFieldParser(LogDirectory & "db-qtypes.txt")
-                testData.SetDelimiters("|")
-                testData.CommentTokens = {"#"}
+            Using qtypeFile As New FileIO.TextFieldParser(LogDirectory & "db-qtypes.txt")
+                qtypeFile.SetDelimiters("|")
+                qtypeFile.CommentTokens = {"#"}
 
                 tblQTypes.Columns.Add("QType", Type.GetType("System.String"))
                 tblQTypes.Columns.Add("Description", Type.GetType("System.String"))
 
-                While Not testData.EndOfData
+                While Not qtypeFile.EndOfData
                     Try
 
                         ' The count is raised before the read, so it also includes lines that are
                         ' then skipped.
                         intCount += 1
-                        currentLine = testData.ReadFields
+                        currentLine = qtypeFile.ReadFields
 
                         ' A line with more than two fields throws and is skipped. Lines starting
                         ' with "#" never reach this point.
@@ -149,8 +149,8 @@ Public Class MainForm
         Dim l As String = ""
         Dim otherCount As Integer
         Dim neatCount As Integer
-        Dim strNewLine As String
-        Dim BShading As String
+        Dim FlagsChar As String
+        Dim FlagsHex As String
         Dim intDataCount As Integer
         Dim intAnalysedCount As Integer
         Dim intMultiplier As Integer
@@ -168,17 +168,17 @@ Public Class MainForm
         Dim logArray4 As String()
         Dim strNewLineUnused As String = Nothing
         Dim BShadingUnused As String = Nothing
-        Dim flagsArray As String
+        Dim Response As String
         Dim InternalID As String
-        Dim fulltext As String
+        Dim QueryName As String
         Dim Opcode As String
         Dim ProtocolCode As String
         Dim QueryResp As String
         Dim RemoteIP As String
         Dim SndRcv As String
-        Dim f_protocol As String
-        Dim f_source As String
-        Dim AuthOrig As String
+        Dim f_threadid As String
+        Dim f_time As String
+        Dim QType As String
         Dim Xid As String
         Dim line2 As String()
         Dim arr As String()
@@ -233,11 +233,11 @@ Public Class MainForm
                             ' into the Time column and token 3 goes to ThreadID. Otherwise token 1
                             ' is Time and token 2 is ThreadID.
                             If packetArray.Length > 3 Then
-                                f_source = packetArray(1) & " " & packetArray(2)
-                                f_protocol = packetArray(3)
+                                f_time = packetArray(1) & " " & packetArray(2)
+                                f_threadid = packetArray(3)
                             Else
-                                f_source = packetArray(1)
-                                f_protocol = packetArray(2)
+                                f_time = packetArray(1)
+                                f_threadid = packetArray(2)
                             End If
 
                             logArray = System.Text.RegularExpressions.Regex.Split(logArray4(1), " ")
@@ -256,34 +256,32 @@ Public Class MainForm
                             ' SERVFAIL are 8 long. NOERROR and REFUSED take one extra leading
                             ' character, which the parser's default whitespace trimming removes
                             ' when it is a space.
-                            BShading = Microsoft.VisualBasic.Left(line1(0), 4)
-                            strNewLine = Mid(line1(0), 6, 4)
-                            flagsArray = Microsoft.VisualBasic.Right(line1(0), 8)
+                            FlagsHex = Microsoft.VisualBasic.Left(line1(0), 4)
+                            FlagsChar = Mid(line1(0), 6, 4)
+                            Response = Microsoft.VisualBasic.Right(line1(0), 8)
                             line2 = System.Text.RegularExpressions.Regex.Split(logArray4(1), "\]\s")
 
-                            AuthOrig = ""
-                            fulltext = ""
+                            QType = ""
+                            QueryName = ""
                             arr = System.Text.RegularExpressions.Regex.Split(line2(1), "\s")
                             ' With two tokens after the flags, the first goes to QType and the
                             ' second is the name. With one token QType stays empty, so the row
                             ' drops out of the inner join in BuildProtocolSummary.
                             If arr.Length > 1 Then
-                                AuthOrig = arr(0)
-                                fulltext = System.Text.RegularExpressions.Regex.Replace(arr(1), "\((.*?)\)", ".")
+                                QType = arr(0)
+                                QueryName = System.Text.RegularExpressions.Regex.Replace(arr(1), "\((.*?)\)", ".")
                             Else
-                                AuthOrig = ""
-                                fulltext = System.Text.RegularExpressions.Regex.Replace(arr(0), "\((.*?)\)", ".")
+                                QType = ""
+                                QueryName = System.Text.RegularExpressions.Regex.Replace(arr(0), "\((.*?)\)", ".")
                             End If
-                            fulltext = fulltext.TrimStart("."c)
-                            fulltext = fulltext.TrimEnd("."c)
+                            QueryName = QueryName.TrimStart("."c)
+                            QueryName = QueryName.TrimEnd("."c)
 
                             ' Field order must match the 16 columns added in Form1_Load.
-                            ' f_datetime fills Date, f_source fills Time and f_protocol fills
-                            ' ThreadID. BShading, strNewLine and flagsArray fill FlagsHex,
-                            ' FlagsChar and Response. AuthOrig and fulltext fill QType and Name. A
+                            ' f_datetime fills Date and QueryName fills Name. A
                             ' "|" inside any value adds a field, and the read-back below then
                             ' skips that line.
-                            strOutLine = f_datetime & "|" & f_source & "|" & f_protocol & "|PACKET|" & InternalID & "|" & ProtocolCode & "|" & SndRcv & "|" & RemoteIP & "|" & Xid & "|" & QueryResp & "|" & Opcode & "|" & BShading & "|" & strNewLine & "|" & flagsArray & "|" & AuthOrig & "|" & fulltext
+                            strOutLine = f_datetime & "|" & f_time & "|" & f_threadid & "|PACKET|" & InternalID & "|" & ProtocolCode & "|" & SndRcv & "|" & RemoteIP & "|" & Xid & "|" & QueryResp & "|" & Opcode & "|" & FlagsHex & "|" & FlagsChar & "|" & Response & "|" & QType & "|" & QueryName
 
                             neatCount += 1
 
@@ -855,7 +853,7 @@ Public Class MainForm
         ' Only strings made of digits and dots, with a dot after the first character, get past
         ' this test. This limits the text joined into the cmd.exe command line to digits and dots.
         If strIP.IndexOf(".", 0) > 0 And System.Text.RegularExpressions.Regex.IsMatch(strIP, "^[0-9.]+$") Then
-            Dim myserver As Process
+            Dim nbtstatProcess As Process
             Dim outputfile As String
             Dim outputfilereader As System.IO.StreamReader
             Dim processResult As String
@@ -865,19 +863,19 @@ Public Class MainForm
             outputfile = TempPath & "more_" & strIP & ".txt"
             processResultLine = ""
             processResult = ""
-            myserver = New Process
-            myserver.StartInfo.FileName = "cmd.exe"
-            myserver.StartInfo.Arguments = "/C nbtstat -A " & strIP & " > """ & outputfile & """ && exit"
-            myserver.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-            myserver.StartInfo.CreateNoWindow = True
-            myserver.Start()
+            nbtstatProcess = New Process
+            nbtstatProcess.StartInfo.FileName = "cmd.exe"
+            nbtstatProcess.StartInfo.Arguments = "/C nbtstat -A " & strIP & " > """ & outputfile & """ && exit"
+            nbtstatProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+            nbtstatProcess.StartInfo.CreateNoWindow = True
+            nbtstatProcess.Start()
             ' nbtstat gets five seconds and is then killed. The output file is read with whatever
             ' it holds at that point.
-            myserver.WaitForExit(5000)
-            If Not myserver.HasExited Then
-                myserver.Kill()
+            nbtstatProcess.WaitForExit(5000)
+            If Not nbtstatProcess.HasExited Then
+                nbtstatProcess.Kill()
             End If
-            myserver.Close()
+            nbtstatProcess.Close()
             outputfilereader = New System.IO.StreamReader(outputfile)
             While outputfilereader.Peek >= 0
                 processResultLine = outputfilereader.ReadLine()

@@ -48,9 +48,9 @@ Public Class SettingsForm
     End Sub
 
     Private Sub AutoDetect()
-        Dim ProcessWindows As Process = New Process
-        Dim FileToMonitor As String = My.Forms.MainForm.TempPath & "netsh_output.txt"
-        Dim WinName As String = ""
+        Dim NetshProcess As Process = New Process
+        Dim NetshOutputFile As String = My.Forms.MainForm.TempPath & "netsh_output.txt"
+        Dim DetectedName As String = ""
         Dim FSO As Object, tf As Object, DataLine As Object
 
         FSO = CreateObject("Scripting.FileSystemObject")
@@ -59,44 +59,44 @@ Public Class SettingsForm
             Select Case Strings.Left(osVersion, 3)
 
                 Case "5.1", "5.2", "6.0"
-                    ProcessWindows.StartInfo.FileName = "cmd.exe"
+                    NetshProcess.StartInfo.FileName = "cmd.exe"
 
-                    ProcessWindows.StartInfo.Arguments = "/C netsh firewall show logging > """ & FileToMonitor & """ && exit"
+                    NetshProcess.StartInfo.Arguments = "/C netsh firewall show logging > """ & NetshOutputFile & """ && exit"
 
                 Case "6.1"
-                    ProcessWindows.StartInfo.FileName = "cmd.exe"
+                    NetshProcess.StartInfo.FileName = "cmd.exe"
 
-                    ProcessWindows.StartInfo.Arguments = "/C netsh firewall show logging > """ & FileToMonitor & """ && exit"
+                    NetshProcess.StartInfo.Arguments = "/C netsh firewall show logging > """ & NetshOutputFile & """ && exit"
 
                 Case Else
 
             End Select
 
-            ProcessWindows.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-            ProcessWindows.StartInfo.CreateNoWindow = True
-            ProcessWindows.Start()
-            ProcessWindows.WaitForExit(5000)
+            NetshProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+            NetshProcess.StartInfo.CreateNoWindow = True
+            NetshProcess.Start()
+            NetshProcess.WaitForExit(5000)
 
 
-            If Not ProcessWindows.HasExited Then
-                ProcessWindows.Kill()
+            If Not NetshProcess.HasExited Then
+                NetshProcess.Kill()
             End If
 
-            ProcessWindows.Close()
+            NetshProcess.Close()
 
 
-            tf = FSO.OpenTextFile(FileToMonitor, 1, False)
+            tf = FSO.OpenTextFile(NetshOutputFile, 1, False)
 
             Do Until tf.AtEndOfStream = True
                 DataLine = tf.ReadLine()
                 If Strings.Left(DataLine, 13) = "File location" Then
 
-                    WinName = Replace(DataLine, "File location", "")
-                    WinName = Replace(WinName, "=", "")
-                    WinName = Trim(WinName)
+                    DetectedName = Replace(DataLine, "File location", "")
+                    DetectedName = Replace(DetectedName, "=", "")
+                    DetectedName = Trim(DetectedName)
 
-                    MessageBox.Show("Detected filename: " & WinName)
-                    txtLogName.Text = WinName
+                    MessageBox.Show("Detected filename: " & DetectedName)
+                    txtLogName.Text = DetectedName
                     Exit Do
                 End If
             Loop
