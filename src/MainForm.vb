@@ -87,10 +87,10 @@ Public Class MainForm
                 Me.Width = 1000
                 ' Dividing 750 by 3 gives 250, and dividing 1000 by 4 gives 250 for each of the
                 ' three width-based splitters.
-                Me.SplitContainer1.SplitterDistance = (1 * (Me.Height / 3))
-                Me.SplitContainer3.SplitterDistance = (1 * (Me.Width / 4))
-                Me.SplitContainer5.SplitterDistance = (1 * (Me.Width / 4))
-                Me.SplitContainer7.SplitterDistance = (1 * (Me.Width / 4))
+                Me.SplitContainer1.SplitterDistance = Me.Height / 3
+                Me.SplitContainer3.SplitterDistance = Me.Width / 4
+                Me.SplitContainer5.SplitterDistance = Me.Width / 4
+                Me.SplitContainer7.SplitterDistance = Me.Width / 4
             End If
 
 
@@ -166,8 +166,6 @@ Public Class MainForm
         Dim logArray As String()
         Dim f_datetime As String
         Dim logArray4 As String()
-        Dim strNewLineUnused As String = Nothing
-        Dim BShadingUnused As String = Nothing
         Dim Response As String
         Dim InternalID As String
         Dim QueryName As String
@@ -800,7 +798,7 @@ Public Class MainForm
 
             ' The permission message is chosen by searching the exception text for "denied" or
             ' "Access". Any other error is reported as a format error.
-            If ex.Message.ToString.Contains("denied") Or ex.Message.ToString.Contains("Access") Then
+            If ex.Message.Contains("denied") Or ex.Message.Contains("Access") Then
                 MessageBox.Show("Warning: You do not have permission to access the configured log file. To resolve this:" & vbNewLine & vbNewLine & "a) Grant yourself permssion to the configured log file location" & vbNewLine & vbNewLine & "  OR" & vbNewLine & vbNewLine & "b) Copy the log file to a readable location, and change it in Settings" & vbNewLine & vbNewLine & "  OR" & vbNewLine & vbNewLine & "c) Run this application as an Administrator")
             Else
                 MessageBox.Show("Error in log file format: " & Err.Number & vbNewLine & ex.Message)

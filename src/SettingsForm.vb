@@ -5,8 +5,7 @@
 Public Class SettingsForm
 
 
-    Private osVersion As String = My.Computer.Info.OSVersion.ToString()
-    Private icnCount As Integer = 0
+    Private osVersion As String = My.Computer.Info.OSVersion
 
     Private Sub frmSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
