@@ -411,13 +411,12 @@ Public Class MainForm
             ' "Ready." status.
             strLogFile = strLogFile & " (Analysed " & intAnalysedCount & " of " & intDataCount & " rows)"
 
-            System.IO.File.Delete(strTempFileName)
             LoadDataTable = tblBase2
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
-            'the parsed copy is removed after a failed or stopped load too
+            'the parsed copy is removed however the load ends
             If strTempFileName IsNot Nothing Then System.IO.File.Delete(strTempFileName)
         End Try
     End Function
